@@ -363,7 +363,7 @@ Public Class frmMain
                         ' The separator goes after every file, including the last. It is added
                         ' after the conversion above, so it stays CR+LF even when LF or CR output
                         ' is chosen.
-                        strFilelist.AppendLine()
+                        strFilelist.Append(vbCrLf)
                     End If
                     'テキストファイルに保存
                     Select Case cmbWriteCode.Text
@@ -477,7 +477,7 @@ Public Class frmMain
 
                     '改行コードでファイルを区切る場合
                     If chkWriteAddCRLF.Checked = True Then
-                        strFilelist.AppendLine()
+                        strFilelist.Append(vbCrLf)
                     End If
                     'テキストファイルに保存
                     Select Case cmbWriteCode.Text
