@@ -47,14 +47,16 @@ Public Class frmMainTests
     End Function
 
     ''' <summary>Raises one of the list's protected On… methods, so the form's Handles clauses run.</summary>
-    Private Function Raise(ByVal method As String, ByVal data As DataObject) As DragEventArgs
-        Dim e As New DragEventArgs(data, 0, 0, 0, DragDropEffects.All, DragDropEffects.None)
+    Private Sub Raise(ByVal method As String, ByVal e As EventArgs)
         GetType(Control).GetMethod(method, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(f.lstbTargetFile, New Object() {e})
-        Return e
+    End Sub
+
+    Private Function Dragged(ByVal data As DataObject) As DragEventArgs
+        Return New DragEventArgs(data, 0, 0, 0, DragDropEffects.All, DragDropEffects.None)
     End Function
 
     Private Sub Drop(ByVal ParamArray paths() As String)
-        Raise("OnDragDrop", New DataObject(DataFormats.FileDrop, paths))
+        Raise("OnDragDrop", Dragged(New DataObject(DataFormats.FileDrop, paths)))
     End Sub
 
     Private Function TextFile(ByVal name As String, ByVal text As String) As String
@@ -125,8 +127,12 @@ Public Class frmMainTests
 
     <Fact>
     Public Sub DropOnList_TakesFileDropsInOrder()
-        Assert.Equal(DragDropEffects.Copy, Raise("OnDragEnter", New DataObject(DataFormats.FileDrop, New String() {"x.txt"})).Effect)
-        Assert.Equal(DragDropEffects.None, Raise("OnDragEnter", New DataObject(DataFormats.Text, "x")).Effect)
+        Dim files As DragEventArgs = Dragged(New DataObject(DataFormats.FileDrop, New String() {"x.txt"}))
+        Dim text As DragEventArgs = Dragged(New DataObject(DataFormats.Text, "x"))
+        Raise("OnDragEnter", files)
+        Raise("OnDragEnter", text)
+        Assert.Equal(DragDropEffects.Copy, files.Effect)
+        Assert.Equal(DragDropEffects.None, text.Effect)
 
         Dim c As String = Path.Combine(dir, "c.txt"), a As String = Path.Combine(dir, "a.log")
         Drop(c, Path.Combine(dir, "b.dat"), a)
@@ -181,7 +187,7 @@ Public Class frmMainTests
     <Fact>
     Public Sub ListClick_ChecksFileMode()
         f.rbTargetDir.Checked = True
-        GetType(Control).GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(f.lstbTargetFile, New Object() {EventArgs.Empty})
+        Raise("OnClick", EventArgs.Empty)
         Assert.True(f.rbTargetFile.Checked)
     End Sub
 
