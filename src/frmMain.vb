@@ -54,8 +54,9 @@ Public Class frmMain
             Me.rbTargetDir.Checked = True
         End If
 
-        fbDialogReadDir.ShowDialog()
-        Me.txtTargetDir.Text = fbDialogReadDir.SelectedPath
+        If fbDialogReadDir.ShowDialog() = Windows.Forms.DialogResult.OK Then
+            Me.txtTargetDir.Text = fbDialogReadDir.SelectedPath
+        End If
     End Sub
 
     ''' <summary>
@@ -71,7 +72,7 @@ Public Class frmMain
         If Me.ofDialogReadFile.ShowDialog() = Windows.Forms.DialogResult.OK Then
             Dim strExtension As String
             Dim strFilename As String = Path.GetFileName(Me.ofDialogReadFile.FileName)
-            strExtension = Path.GetExtension(Me.ofDialogReadFile.FileName)
+            strExtension = Path.GetExtension(Me.ofDialogReadFile.FileName).ToLower
             Select Case strExtension
                 ' Other extensions are dropped without a message. The same file can be added more
                 ' than once, and it is then joined more than once.
@@ -202,7 +203,7 @@ Public Class frmMain
         Dim strExtension As String
         For i = 0 To strFilepath.Length - 1
             strFilename = Path.GetFileName(strFilepath(i))
-            strExtension = Path.GetExtension(strFilepath(i))
+            strExtension = Path.GetExtension(strFilepath(i)).ToLower
             Select Case strExtension
                 Case ".txt", ".csv", ".tsv", ".log", ".bat", ".vbs", ".html", ".htm", ".alo", ".blo"
                     Me.lstbTargetFile.Items.Add(strFilename)
@@ -238,8 +239,9 @@ Public Class frmMain
     ''' <param name="e"></param>
     ''' <remarks></remarks>
     Private Sub btnWriteSaveDir_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnWriteSaveDir.Click
-        fbDialogWriteDir.ShowDialog()
-        Me.txtWriteSaveDir.Text = fbDialogWriteDir.SelectedPath
+        If fbDialogWriteDir.ShowDialog() = Windows.Forms.DialogResult.OK Then
+            Me.txtWriteSaveDir.Text = fbDialogWriteDir.SelectedPath
+        End If
     End Sub
 
 #End Region
@@ -301,12 +303,12 @@ Public Class frmMain
         ' output file.
         For i = 0 To strFiles.Length - 1
             'チェック用に拡張子を取っておく
-            Dim strExtension As String = Path.GetExtension(strFiles(i))
+            Dim strExtension As String = Path.GetExtension(strFiles(i)).ToLower
             '拡張子によるフィルタ
             Select Case strExtension
                 Case ".txt", ".csv", ".tsv", ".log", ".bat", ".vbs", ".html", ".htm", ".alo", ".blo"
-                    ' If cmbReadCodeAssign.Text is none of the three values, nothing is read for
-                    ' this file.
+                    ' If cmbReadCodeAssign.Text is none of the three values, the file is read as
+                    ' Shift-JIS.
                     Dim sr As System.IO.StreamReader
                     Dim sr2 As System.IO.StreamReader
                     Dim sr3 As System.IO.StreamReader
@@ -325,6 +327,10 @@ Public Class frmMain
                             sr3 = New System.IO.StreamReader(strFiles(i), System.Text.Encoding.GetEncoding("utf-8"))
                             strFilelist.Append(sr3.ReadToEnd)
                             sr3.Dispose()
+                        Case Else
+                            sr = New System.IO.StreamReader(strFiles(i), System.Text.Encoding.GetEncoding("shift-jis"))
+                            strFilelist.Append(sr.ReadToEnd)
+                            sr.Dispose()
 
                     End Select
                     If chkRemoveCRLF.Checked = True Then
@@ -383,9 +389,9 @@ Public Class frmMain
             End Select
             '進行状況の更新
             pbMain.PerformStep()
-            ' The bar steps for every file, including ones the extension filter skipped.
-            ' PerformStep stops at Maximum, which is the file count minus one.
-            labProgress.Text = pbMain.Value + 1 & "/" & strFiles.Length
+            ' The bar and the label count every file, including ones the extension filter
+            ' skipped. PerformStep stops at Maximum, which is the file count minus one.
+            labProgress.Text = i + 1 & "/" & strFiles.Length
             ' The loop runs on the UI thread, and this lets the bar and label repaint between
             ' files.
             Application.DoEvents()
@@ -427,7 +433,7 @@ Public Class frmMain
             'チェック用に拡張子を取っておく
             strTargetFile = Me.lstbTargetPath.Items(i).ToString
             ' The path comes from the hidden list at the same index as the visible name.
-            Dim strExtension As String = Path.GetExtension(strTargetFile)
+            Dim strExtension As String = Path.GetExtension(strTargetFile).ToLower
             '拡張子によるフィルタ
             Select Case strExtension
                 ' The per-file steps match Bind_Dir: read, optionally strip lone CR and LF,
@@ -452,6 +458,10 @@ Public Class frmMain
                             sr3 = New System.IO.StreamReader(strTargetFile, System.Text.Encoding.GetEncoding("utf-8"))
                             strFilelist.Append(sr3.ReadToEnd)
                             sr3.Dispose()
+                        Case Else
+                            sr = New System.IO.StreamReader(strTargetFile, System.Text.Encoding.GetEncoding("shift-jis"))
+                            strFilelist.Append(sr.ReadToEnd)
+                            sr.Dispose()
                     End Select
 
                     If chkRemoveCRLF.Checked = True Then
@@ -493,7 +503,7 @@ Public Class frmMain
             End Select
             '進行状況の更新
             pbMain.PerformStep()
-            labProgress.Text = pbMain.Value + 1 & "/" & Me.lstbTargetFile.Items.Count
+            labProgress.Text = i + 1 & "/" & Me.lstbTargetFile.Items.Count
             Application.DoEvents()
             ' The buffer must be cleared here, or the next append would write earlier files again.
             strFilelist.Remove(0, strFilelist.Length)
@@ -509,10 +519,14 @@ Public Class frmMain
         'ターゲットのチェック
         If Me.rbTargetDir.Checked = True Then
             ' Returns 1 at the first failed check, after showing its message, and 0 when all
-            ' checks pass. In folder mode only an empty path is rejected here; the file count is
-            ' checked in Bind_Dir.
+            ' checks pass. In folder mode an empty path or a missing folder is rejected here; the
+            ' file count is checked in Bind_Dir.
             If Me.txtTargetDir.Text = "" Then
                 MessageBox.Show("結合対象のフォルダが指定されていません。" + vbCrLf + "処理を中止します。", strMsgTitle, MessageBoxButtons.OK)
+                Return 1
+            End If
+            If Not Directory.Exists(Me.txtTargetDir.Text) Then
+                MessageBox.Show("結合対象のフォルダが見つかりません。" + vbCrLf + "処理を中止します。", strMsgTitle, MessageBoxButtons.OK)
                 Return 1
             End If
         ElseIf Me.lstbTargetFile.Items.Count < 2 Then
@@ -541,6 +555,10 @@ Public Class frmMain
         End If
         If Me.txtWriteSaveDir.Text = "" Then
             MessageBox.Show("結合設定の保存先フォルダが指定されていません。" + vbCrLf + "処理を中止します。", strMsgTitle, MessageBoxButtons.OK)
+            Return 1
+        End If
+        If Not Directory.Exists(Me.txtWriteSaveDir.Text) Then
+            MessageBox.Show("結合設定の保存先フォルダが見つかりません。" + vbCrLf + "処理を中止します。", strMsgTitle, MessageBoxButtons.OK)
             Return 1
         End If
         If Me.txtWriteSaveFileName.Text = "" Then

@@ -219,6 +219,8 @@ Public Class frmMainTests
         Assert.Equal("twoone", Encoding.ASCII.GetString(Run("out1.txt")))
         f.chkWriteAddCRLF.Checked = True
         Assert.Equal("two" & vbCrLf & "one" & vbCrLf, Encoding.ASCII.GetString(Run("out2.txt")))
+        f.cmbReadCodeAssign.Text = ""
+        Assert.Equal("two" & vbCrLf & "one" & vbCrLf, Encoding.ASCII.GetString(Run("out3.txt")))
     End Sub
 
     <Fact>
@@ -229,6 +231,7 @@ Public Class frmMainTests
         File.WriteAllText(Path.Combine(source, "b.txt"), "two")
         Dim breaks() As Action = {
             Sub() f.txtTargetDir.Text = "",
+            Sub() f.txtTargetDir.Text = Path.Combine(dir, "none"),
             Sub()
                 f.rbTargetFile.Checked = True
                 Drop(Path.Combine(source, "a.txt"))
@@ -236,6 +239,7 @@ Public Class frmMainTests
             Sub() f.cmbWriteCode.Text = "",
             Sub() f.cmbWriteConvertCRLF.Text = "",
             Sub() f.txtWriteSaveDir.Text = "",
+            Sub() f.txtWriteSaveDir.Text = Path.Combine(dir, "none"),
             Sub() f.txtWriteSaveFileName.Text = "",
             Sub() File.Delete(Path.Combine(source, "b.txt"))}
         For Each break As Action In breaks
