@@ -26,7 +26,7 @@ Public Class frmMain
     ''' <param name="sender"></param>
     ''' <param name="e"></param>
     ''' <remarks></remarks>
-    Private Sub mainToolFileQuit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mainMenuFileQuit.Click
+    Private Sub mainMenuFileQuit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mainMenuFileQuit.Click
         Application.Exit()
     End Sub
     ''' <summary>
@@ -238,7 +238,7 @@ Public Class frmMain
     ''' <param name="sender"></param>
     ''' <param name="e"></param>
     ''' <remarks></remarks>
-    Private Sub btnWriteSaveDir_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnWriteSaveDir.Click
+    Private Sub btnWriteSaveDir_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnWriteSaveDir.Click
         If fbDialogWriteDir.ShowDialog() = Windows.Forms.DialogResult.OK Then
             Me.txtWriteSaveDir.Text = fbDialogWriteDir.SelectedPath
         End If
