@@ -310,8 +310,6 @@ Public Class frmMain
                     ' If cmbReadCodeAssign.Text is none of the three values, the file is read as
                     ' Shift-JIS.
                     Dim sr As System.IO.StreamReader
-                    Dim sr2 As System.IO.StreamReader
-                    Dim sr3 As System.IO.StreamReader
                     'デフォルトの場合は、
                     '読み込みの文字コードに従う
                     Select Case cmbReadCodeAssign.Text
@@ -320,13 +318,13 @@ Public Class frmMain
                             strFilelist.Append(sr.ReadToEnd)
                             sr.Dispose()
                         Case "EUC"
-                            sr2 = New System.IO.StreamReader(strFiles(i), System.Text.Encoding.GetEncoding("euc-jp"))
-                            strFilelist.Append(sr2.ReadToEnd)
-                            sr2.Dispose()
+                            sr = New System.IO.StreamReader(strFiles(i), System.Text.Encoding.GetEncoding("euc-jp"))
+                            strFilelist.Append(sr.ReadToEnd)
+                            sr.Dispose()
                         Case "UTF-8"
-                            sr3 = New System.IO.StreamReader(strFiles(i), System.Text.Encoding.GetEncoding("utf-8"))
-                            strFilelist.Append(sr3.ReadToEnd)
-                            sr3.Dispose()
+                            sr = New System.IO.StreamReader(strFiles(i), System.Text.Encoding.GetEncoding("utf-8"))
+                            strFilelist.Append(sr.ReadToEnd)
+                            sr.Dispose()
                         Case Else
                             sr = New System.IO.StreamReader(strFiles(i), System.Text.Encoding.GetEncoding("shift-jis"))
                             strFilelist.Append(sr.ReadToEnd)
@@ -440,8 +438,6 @@ Public Class frmMain
                 ' convert line endings, optionally add a separator, then append.
                 Case ".txt", ".csv", ".tsv", ".log", ".bat", ".vbs", ".html", ".htm", ".alo", ".blo"
                     Dim sr As System.IO.StreamReader
-                    Dim sr2 As System.IO.StreamReader
-                    Dim sr3 As System.IO.StreamReader
                     '読み込みの場合の設定
                     'デフォルトの場合は、
                     '読み込みの文字コードに従う
@@ -451,13 +447,13 @@ Public Class frmMain
                             strFilelist.Append(sr.ReadToEnd)
                             sr.Dispose()
                         Case "EUC"
-                            sr2 = New System.IO.StreamReader(strTargetFile, System.Text.Encoding.GetEncoding("euc-jp"))
-                            strFilelist.Append(sr2.ReadToEnd)
-                            sr2.Dispose()
+                            sr = New System.IO.StreamReader(strTargetFile, System.Text.Encoding.GetEncoding("euc-jp"))
+                            strFilelist.Append(sr.ReadToEnd)
+                            sr.Dispose()
                         Case "UTF-8"
-                            sr3 = New System.IO.StreamReader(strTargetFile, System.Text.Encoding.GetEncoding("utf-8"))
-                            strFilelist.Append(sr3.ReadToEnd)
-                            sr3.Dispose()
+                            sr = New System.IO.StreamReader(strTargetFile, System.Text.Encoding.GetEncoding("utf-8"))
+                            strFilelist.Append(sr.ReadToEnd)
+                            sr.Dispose()
                         Case Else
                             sr = New System.IO.StreamReader(strTargetFile, System.Text.Encoding.GetEncoding("shift-jis"))
                             strFilelist.Append(sr.ReadToEnd)
