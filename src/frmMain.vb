@@ -276,7 +276,7 @@ Public Class frmMain
     ''' <remarks></remarks>
     Private Sub Bind_Dir()
         Dim strFiles() As String
-        Dim strFilelist As StringBuilder = New StringBuilder
+        Dim strFileText As StringBuilder = New StringBuilder
         Dim i As Integer
 
 
@@ -299,7 +299,7 @@ Public Class frmMain
         '保存先ファイルとディレクトリの設定
         Dim strSaveFile As String = Me.txtWriteSaveDir.Text & "\" & Me.txtWriteSaveFileName.Text
 
-        ' strFilelist holds one file's text at a time, and each pass appends that text to the
+        ' strFileText holds one file's text at a time, and each pass appends that text to the
         ' output file.
         For i = 0 To strFiles.Length - 1
             'チェック用に拡張子を取っておく
@@ -315,19 +315,19 @@ Public Class frmMain
                     Select Case cmbReadCodeAssign.Text
                         Case "Shift-JIS"
                             sr = New System.IO.StreamReader(strFiles(i), System.Text.Encoding.GetEncoding("shift-jis"))
-                            strFilelist.Append(sr.ReadToEnd)
+                            strFileText.Append(sr.ReadToEnd)
                             sr.Dispose()
                         Case "EUC"
                             sr = New System.IO.StreamReader(strFiles(i), System.Text.Encoding.GetEncoding("euc-jp"))
-                            strFilelist.Append(sr.ReadToEnd)
+                            strFileText.Append(sr.ReadToEnd)
                             sr.Dispose()
                         Case "UTF-8"
                             sr = New System.IO.StreamReader(strFiles(i), System.Text.Encoding.GetEncoding("utf-8"))
-                            strFilelist.Append(sr.ReadToEnd)
+                            strFileText.Append(sr.ReadToEnd)
                             sr.Dispose()
                         Case Else
                             sr = New System.IO.StreamReader(strFiles(i), System.Text.Encoding.GetEncoding("shift-jis"))
-                            strFilelist.Append(sr.ReadToEnd)
+                            strFileText.Append(sr.ReadToEnd)
                             sr.Dispose()
 
                     End Select
@@ -335,10 +335,10 @@ Public Class frmMain
                         ' CR+LF pairs are swapped for the long literal first, so the next two
                         ' lines strip only lone CR and LF, and the last line restores the pairs.
                         ' Example: "a" CR LF "b" CR "c" LF becomes "a" CR LF "bc".
-                        strFilelist.Replace(vbCrLf, "jfoijeあaojgoaいjgoijgolajghうagjaiajfojefoijwoaiえfjeoiwajefoiaおjfoiafjiajefかoajfoaw")
-                        strFilelist.Replace(vbCr, "")
-                        strFilelist.Replace(vbLf, "")
-                        strFilelist.Replace("jfoijeあaojgoaいjgoijgolajghうagjaiajfojefoijwoaiえfjeoiwajefoiaおjfoiafjiajefかoajfoaw", vbCrLf)
+                        strFileText.Replace(vbCrLf, "jfoijeあaojgoaいjgoijgolajghうagjaiajfojefoijwoaiえfjeoiwajefoiaおjfoiafjiajefかoajfoaw")
+                        strFileText.Replace(vbCr, "")
+                        strFileText.Replace(vbLf, "")
+                        strFileText.Replace("jfoijeあaojgoaいjgoijgolajghうagjaiajfojefoijwoaiえfjeoiwajefoiaおjfoiafjiajefかoajfoaw", vbCrLf)
                     End If
 
                     '改行コードの変換
@@ -347,19 +347,19 @@ Public Class frmMain
                         ' turning an existing pair into CR CR LF. Example: "a" CR LF "b" CR "c"
                         ' gives "a" LF "b" LF "c", then "a" CR LF "b" CR LF "c".
                         Case "CR+LF"
-                            strFilelist.Replace(vbCrLf, vbLf)
-                            strFilelist.Replace(vbCr, vbLf)
-                            strFilelist.Replace(vbLf, vbCrLf)
+                            strFileText.Replace(vbCrLf, vbLf)
+                            strFileText.Replace(vbCr, vbLf)
+                            strFileText.Replace(vbLf, vbCrLf)
                         Case "CR"
                             ' CR+LF must become CR before lone LF is replaced, or each pair would
                             ' end up as CR CR.
-                            strFilelist.Replace(vbCrLf, vbCr)
-                            strFilelist.Replace(vbLf, vbCr)
+                            strFileText.Replace(vbCrLf, vbCr)
+                            strFileText.Replace(vbLf, vbCr)
                         Case "LF"
                             ' CR+LF must become LF before lone CR is replaced, or each pair would
                             ' end up as LF LF.
-                            strFilelist.Replace(vbCrLf, vbLf)
-                            strFilelist.Replace(vbCr, vbLf)
+                            strFileText.Replace(vbCrLf, vbLf)
+                            strFileText.Replace(vbCr, vbLf)
                     End Select
 
                     '改行コードでファイルを区切る場合
@@ -367,7 +367,7 @@ Public Class frmMain
                         ' The separator goes after every file, including the last. It is added
                         ' after the conversion above, so it stays CR+LF even when LF or CR output
                         ' is chosen.
-                        strFilelist.Append(vbCrLf)
+                        strFileText.Append(vbCrLf)
                     End If
                     'テキストファイルに保存
                     Select Case cmbWriteCode.Text
@@ -375,14 +375,14 @@ Public Class frmMain
                             ' AppendAllText creates the file on the first write and appends after
                             ' that. A file that already has this name is added to, never replaced.
                             ' Code page 932 is Shift-JIS and 51932 is EUC-JP.
-                            File.AppendAllText(strSaveFile, strFilelist.ToString, System.Text.Encoding.GetEncoding(932))
+                            File.AppendAllText(strSaveFile, strFileText.ToString, System.Text.Encoding.GetEncoding(932))
                         Case "EUC"
-                            File.AppendAllText(strSaveFile, strFilelist.ToString, System.Text.Encoding.GetEncoding(51932))
+                            File.AppendAllText(strSaveFile, strFileText.ToString, System.Text.Encoding.GetEncoding(51932))
                         Case "UTF-8"
-                            File.AppendAllText(strSaveFile, strFilelist.ToString, System.Text.Encoding.GetEncoding("utf-8"))
+                            File.AppendAllText(strSaveFile, strFileText.ToString, System.Text.Encoding.GetEncoding("utf-8"))
                         ' Any other value falls back to Shift-JIS.
                         Case Else
-                            File.AppendAllText(strSaveFile, strFilelist.ToString, System.Text.Encoding.GetEncoding("shift-jis"))
+                            File.AppendAllText(strSaveFile, strFileText.ToString, System.Text.Encoding.GetEncoding("shift-jis"))
                     End Select
             End Select
             '進行状況の更新
@@ -395,7 +395,7 @@ Public Class frmMain
             Application.DoEvents()
             ' The buffer is cleared on every pass, even after a skipped file, so earlier files are
             ' not written again.
-            strFilelist.Remove(0, strFilelist.Length)
+            strFileText.Remove(0, strFileText.Length)
         Next
     End Sub
 
@@ -405,7 +405,7 @@ Public Class frmMain
     ''' <remarks></remarks>
     Private Sub Bind_Files()
 
-        Dim strFilelist As StringBuilder = New StringBuilder
+        Dim strFileText As StringBuilder = New StringBuilder
         Dim i As Integer
         Dim strTargetFile As String
 
@@ -444,57 +444,57 @@ Public Class frmMain
                     Select Case cmbReadCodeAssign.Text
                         Case "Shift-JIS"
                             sr = New System.IO.StreamReader(strTargetFile, System.Text.Encoding.GetEncoding("shift-jis"))
-                            strFilelist.Append(sr.ReadToEnd)
+                            strFileText.Append(sr.ReadToEnd)
                             sr.Dispose()
                         Case "EUC"
                             sr = New System.IO.StreamReader(strTargetFile, System.Text.Encoding.GetEncoding("euc-jp"))
-                            strFilelist.Append(sr.ReadToEnd)
+                            strFileText.Append(sr.ReadToEnd)
                             sr.Dispose()
                         Case "UTF-8"
                             sr = New System.IO.StreamReader(strTargetFile, System.Text.Encoding.GetEncoding("utf-8"))
-                            strFilelist.Append(sr.ReadToEnd)
+                            strFileText.Append(sr.ReadToEnd)
                             sr.Dispose()
                         Case Else
                             sr = New System.IO.StreamReader(strTargetFile, System.Text.Encoding.GetEncoding("shift-jis"))
-                            strFilelist.Append(sr.ReadToEnd)
+                            strFileText.Append(sr.ReadToEnd)
                             sr.Dispose()
                     End Select
 
                     If chkRemoveCRLF.Checked = True Then
-                        strFilelist.Replace(vbCrLf, "jfoijeあaojgoaいjgoijgolajghうagjaiajfojefoijwoaiえfjeoiwajefoiaおjfoiafjiajefかoajfoaw")
-                        strFilelist.Replace(vbCr, "")
-                        strFilelist.Replace(vbLf, "")
-                        strFilelist.Replace("jfoijeあaojgoaいjgoijgolajghうagjaiajfojefoijwoaiえfjeoiwajefoiaおjfoiafjiajefかoajfoaw", vbCrLf)
+                        strFileText.Replace(vbCrLf, "jfoijeあaojgoaいjgoijgolajghうagjaiajfojefoijwoaiえfjeoiwajefoiaおjfoiafjiajefかoajfoaw")
+                        strFileText.Replace(vbCr, "")
+                        strFileText.Replace(vbLf, "")
+                        strFileText.Replace("jfoijeあaojgoaいjgoijgolajghうagjaiajfojefoijwoaiえfjeoiwajefoiaおjfoiafjiajefかoajfoaw", vbCrLf)
                     End If
 
                     '改行コードの変換
                     Select Case cmbWriteConvertCRLF.Text
                         Case "CR+LF"
-                            strFilelist.Replace(vbCrLf, vbLf)
-                            strFilelist.Replace(vbCr, vbLf)
-                            strFilelist.Replace(vbLf, vbCrLf)
+                            strFileText.Replace(vbCrLf, vbLf)
+                            strFileText.Replace(vbCr, vbLf)
+                            strFileText.Replace(vbLf, vbCrLf)
                         Case "CR"
-                            strFilelist.Replace(vbCrLf, vbCr)
-                            strFilelist.Replace(vbLf, vbCr)
+                            strFileText.Replace(vbCrLf, vbCr)
+                            strFileText.Replace(vbLf, vbCr)
                         Case "LF"
-                            strFilelist.Replace(vbCrLf, vbLf)
-                            strFilelist.Replace(vbCr, vbLf)
+                            strFileText.Replace(vbCrLf, vbLf)
+                            strFileText.Replace(vbCr, vbLf)
                     End Select
 
                     '改行コードでファイルを区切る場合
                     If chkWriteAddCRLF.Checked = True Then
-                        strFilelist.Append(vbCrLf)
+                        strFileText.Append(vbCrLf)
                     End If
                     'テキストファイルに保存
                     Select Case cmbWriteCode.Text
                         Case "Shift-JIS"
-                            File.AppendAllText(strSaveFile, strFilelist.ToString, System.Text.Encoding.GetEncoding(932))
+                            File.AppendAllText(strSaveFile, strFileText.ToString, System.Text.Encoding.GetEncoding(932))
                         Case "EUC"
-                            File.AppendAllText(strSaveFile, strFilelist.ToString, System.Text.Encoding.GetEncoding(51932))
+                            File.AppendAllText(strSaveFile, strFileText.ToString, System.Text.Encoding.GetEncoding(51932))
                         Case "UTF-8"
-                            File.AppendAllText(strSaveFile, strFilelist.ToString, System.Text.Encoding.GetEncoding("utf-8"))
+                            File.AppendAllText(strSaveFile, strFileText.ToString, System.Text.Encoding.GetEncoding("utf-8"))
                         Case Else
-                            File.AppendAllText(strSaveFile, strFilelist.ToString, System.Text.Encoding.GetEncoding("shift-jis"))
+                            File.AppendAllText(strSaveFile, strFileText.ToString, System.Text.Encoding.GetEncoding("shift-jis"))
                     End Select
             End Select
             '進行状況の更新
@@ -502,7 +502,7 @@ Public Class frmMain
             labProgress.Text = i + 1 & "/" & Me.lstbTargetFile.Items.Count
             Application.DoEvents()
             ' The buffer must be cleared here, or the next append would write earlier files again.
-            strFilelist.Remove(0, strFilelist.Length)
+            strFileText.Remove(0, strFileText.Length)
         Next
     End Sub
 
