@@ -255,11 +255,9 @@ Public Class frmMain
     ''' <param name="e"></param>
     ''' <remarks></remarks>
     Private Sub btnBindRun_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBindRun.Click
-        Dim intChk As Integer
         'チェック
-        intChk = Chk_Config()
         ' Chk_Config has already shown its message, so a failed check just stops here.
-        If intChk = 1 Then
+        If Chk_Config() = 1 Then
             Exit Sub
         End If
 
